@@ -3,6 +3,29 @@
 ''' straight to the controls of the default Form1 instance.
 ''' </summary>
 Module Module4
+    Public universalZone As String = "GMT +2" 'The local zone zoneshow assumes
+    Public utc1 As Integer : Public utc2 As Integer 'Offsets of the chosen cities
+    Public Shour1 As Integer : Public Smin1 As String : Public Second1 As String : Public RazlikaGM As Integer
+    Public Shour2 As Integer : Public Smin2 As String : Public Second2 As String : Public RazlikaGM2 As Integer
+    ''' <summary>
+    ''' UTC offset of each city in LoadCity's order, so one index names the same city here and in
+    ''' both lists. Standard time in whole hours, as zoneshow counts; a half-hour zone keeps its
+    ''' whole-hour part.
+    ''' </summary>
+    Public utcCity() As Integer = {
+        4, -10, 3, 0, 5, -7, 2, -10, -11, 1, 3, 12, 3, 13, 5, -3, 2, -5, 5, 5,
+        7, -5, 3, 4, 0, 1, -4, 1, 1, 1, 8, 2, -3, -12, -7, 6, 5, -5, -4, 10,
+        -3, 1, 1, 2, -3, 1, 1, -8, -5, 1, 1, -8, 1, 4, -4, 2, 10, 3, -6, -6,
+        9, 0, 8, 3, -7, -6, -5, -4, -6, 7, 0, 5, 0, 5, 4, -7, -7, -7, 1, -5,
+        5, 3, -7, 2, 2, 2, 5, -6, 1, -4, 4, -7, 3, 5, -8, 2, 2, 2, -5, -5,
+        1, -5, 0, -7, 8, 3, -8, -4, -5, 0, -6, 0, -8, 1, 11, 1, 8, 3, -4, 8,
+        -5, 2, 4, -5, -6, -8, 10, -6, -6, 3, -11, -6, 3, 3, -5, 0, -3, -6, -6, -5,
+        9, 3, -6, 2, 7, -5, -6, 5, -2, -8, -6, 6, -6, -6, 12, 9, 1, -12, -9, -10,
+        1, -3, -11, -10, 3, 7, -8, -3, 4, -5, 1, 1, 1, -4, 8, -6, 0, 2, 1, -3,
+        -5, 3, -4, 1, 2, 4, -4, -8, -8, -8, -7, -4, -4, 1, -3, -8, -7, -3, -8, 4,
+        -4, -6, 9, 8, -6, 1, 10, -8, 1, -3, 5, 8, 2, 10, 5, 4, 3, 2, 1, -8,
+        9, -6, -5, 2, -7, -6, -7, -6, -5, 8, -6, -7, -5, -3, -4, -4, -5, -4, -4, 7,
+        2, 2, -5, 2, -10, 8, -6, -5, 9, -6, -6, 8, -5, -7, 1}
     ''' <summary>
     ''' Fills both drop-down lists with the same city names. Each Items.Add appends, so the order
     ''' written here is the order the lists show.
