@@ -16,4 +16,10 @@ Public Class Form1
         ' Minimum already moves Godin inside InitializeComponent, before the default Form1 exists.
         If IsHandleCreated Then ToDay() : IzborGodina()
     End Sub
+
+    Private Sub L1_Click(sender As Object, e As EventArgs) Handles L1.Click, L2.Click, L3.Click, L4.Click, L5.Click, L6.Click, L7.Click, L8.Click, L9.Click, L10.Click, L11.Click, L12.Click, L13.Click, L14.Click, L15.Click, L16.Click, L17.Click, L18.Click, L19.Click, L20.Click, L21.Click, L22.Click, L23.Click, L24.Click, L25.Click, L26.Click, L27.Click, L28.Click, L29.Click, L30.Click, L31.Click, L32.Click, L33.Click, L34.Click, L35.Click, L36.Click, L37.Click, L38.Click
+        ' Navigacia joins Day and Day2, so they carry the tens and the units of the clicked day.
+        Day = sender.Text \ 10 : Day2 = sender.Text Mod 10
+        IzborGodina()
+    End Sub
 End Class

@@ -362,6 +362,9 @@ Module Module1
             Case 10 : SMounth = 11
             Case 11 : SMounth = 12 : Korekcia()
         End Select
+        ' Korekcia and Korekcia2 write day 31 or a leap 29 after Navigacia coloured the cells, so
+        ' the colouring runs again for those days.
+        PokazvaneData()
         DenOtSedmicata()
         SkrivaneNula()
         DenOtGodinkata()
