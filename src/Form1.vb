@@ -22,4 +22,21 @@ Public Class Form1
         Day = sender.Text \ 10 : Day2 = sender.Text Mod 10
         IzborGodina()
     End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        zapiski()
+    End Sub
+
+    Private Sub saveslist_SelectedIndexChanged(sender As Object, e As EventArgs) Handles saveslist.SelectedIndexChanged
+        ' Under Mono a listed note reads as its full path, while openzapiski takes the file name.
+        ' A "---" line names no file, so openzapiski finds nothing to show.
+        setzapisi = IO.Path.GetFileName(saveslist.Text)
+        openzapiski()
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        getvreme()
+        ' setzapisi2 holds the note shown last, so the note due this minute shows once.
+        If setzapisi <> setzapisi2 Then openzapiski()
+    End Sub
 End Class

@@ -2,15 +2,15 @@ Imports System.IO
 Module Module3
     Public Function zapiski() As Integer
         On Error Resume Next
-        If My.Computer.FileSystem.DirectoryExists("C:\Kalendar_zapiski") Then
+        If My.Computer.FileSystem.DirectoryExists("C:/Kalendar_zapiski") Then
         Else
-            MkDir("C:\Kalendar_zapiski")
+            MkDir("C:/Kalendar_zapiski")
         End If
 
         Dim file As StreamWriter
         ' One file per month, day, hour and minute, so saving twice for the same minute replaces
         ' the earlier note.
-        file = New StreamWriter("C:\Kalendar_zapiski\" & "notice" & "-" & Form1.SetMonth.Text & "-" & Form1.SetDay.Text & "-" & Form1.SetHour.Text & "-" & Form1.SetMin.Text & ".dat")
+        file = New StreamWriter("C:/Kalendar_zapiski/" & "notice" & "-" & Form1.SetMonth.Text & "-" & Form1.SetDay.Text & "-" & Form1.SetHour.Text & "-" & Form1.SetMin.Text & ".dat")
         file.WriteLine(Form1.TextBox1.Text)
         file.Close()
 
@@ -20,10 +20,10 @@ Module Module3
 
     Public Function openzapiski() As Integer
         On Error Resume Next
-        If (File.Exists("C:\Kalendar_zapiski\" & setzapisi)) Then
+        If (File.Exists("C:/Kalendar_zapiski/" & setzapisi)) Then
 
             Dim file As StreamReader
-            file = New StreamReader("C:\Kalendar_zapiski\" & setzapisi)
+            file = New StreamReader("C:/Kalendar_zapiski/" & setzapisi)
             Form1.TextBox1.Text = file.ReadToEnd()
             file.Close()
             ' Clears the selection so the loaded text is not left highlighted.
@@ -38,7 +38,7 @@ Module Module3
         On Error Resume Next
         Form1.saveslist.Items.Clear()
         Form1.saveslist.Items.Add("---")
-        Dim DirInfo As New System.IO.DirectoryInfo("C:\Kalendar_zapiski")
+        Dim DirInfo As New System.IO.DirectoryInfo("C:/Kalendar_zapiski")
         Dim Files() As IO.FileInfo
 
         Dim File As IO.FileInfo
