@@ -39,4 +39,17 @@ Public Class Form1
         ' setzapisi2 holds the note shown last, so the note due this minute shows once.
         If setzapisi <> setzapisi2 Then openzapiski()
     End Sub
+
+    Private Sub CityList1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CityList1.SelectedIndexChanged
+        utc1 = utcCity(CityList1.SelectedIndex)
+    End Sub
+
+    Private Sub CityList2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CityList2.SelectedIndexChanged
+        utc2 = utcCity(CityList2.SelectedIndex)
+    End Sub
+
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        zoneshow()
+        zoneshow2()
+    End Sub
 End Class

@@ -562,9 +562,10 @@ Module Module4
     ''' </summary>
     Public Function zoneshow() As Integer
 
-        ' Both branches read the clock the same way. The sign of utc1 only decides which midnight
-        ' crossing is tested: forward for zero or positive offsets, backward for negative ones.
-        If utc1 >= 0 Then
+        ' Both branches read the clock the same way. Whether the zone is behind the local clock's
+        ' +2 only decides which midnight crossing is tested: forward for offsets of 2 or more,
+        ' backward for smaller ones (so London at local 00:30 is 22:30 yesterday, not -2:30).
+        If utc1 >= 2 Then
             ' TimeString gives the local time as "HH:mm:ss" in 24-hour form. Characters 0-1 are
             ' the hour, 3-4 the minutes and 6-7 the seconds; the colons at 2 and 5 are skipped.
             Shour1 = Val(TimeString.Chars(0))
@@ -588,7 +589,7 @@ Module Module4
                 Form1.TimeZone1.Text = RazlikaGM & ":" & Smin1 & ":" & Second1 & " " & "Днес"
             End If
         Else
-            ' Same parsing as the non-negative branch; see above for the character positions.
+            ' Same parsing as the first branch; see above for the character positions.
             Shour1 = Val(TimeString.Chars(0))
             Shour1 = Shour1 & Val(TimeString.Chars(1))
             Smin1 = Val(TimeString.Chars(3))
@@ -617,7 +618,7 @@ Module Module4
     ''' </summary>
     Public Function zoneshow2() As Integer
 
-        If utc2 >= 0 Then
+        If utc2 >= 2 Then
             Shour2 = Val(TimeString.Chars(0))
             Shour2 = Shour2 & Val(TimeString.Chars(1))
             Smin2 = Val(TimeString.Chars(3))
