@@ -52,4 +52,8 @@ Public Class Form1
         zoneshow()
         zoneshow2()
     End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Form2.Show()
+    End Sub
 End Class

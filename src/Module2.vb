@@ -5,14 +5,15 @@ Module Module2
     Public Hours As Double
     Public Function Timer() As Single
         Seconds = Seconds - 1
-        ' After zero, a tick wraps Seconds back to 59.
+        ' After zero, a tick wraps Seconds back to 59 and takes a minute; the minutes wrap into
+        ' the hours the same way.
         If Seconds = -1 Then
             Seconds = 59
-        End If
-        If Minits <> 0 And Seconds = 59 Then
             Minits = Minits - 1
-        Else
-            Minits = 0
+        End If
+        If Minits = -1 Then
+            Minits = 59
+            Hours = Hours - 1
         End If
     End Function
 
