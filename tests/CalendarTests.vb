@@ -11,6 +11,16 @@ Public Class CalendarTests
         Return form
     End Function
 
+    ''' <summary>
+    ''' The title, the status bar and the day of the year of the selected day.
+    ''' </summary>
+    Private Shared Sub ShowsTheDay(form As Form1, title As String, status As String, dayOfYear As Integer)
+        Assert.Equal(title, form.Text)
+        Assert.Equal(status, form.ToolStripStatusLabel1.Text)
+        Assert.Equal("Ден от годината :" & dayOfYear, form.Den_Ot_Godina.Text)
+        Assert.Equal(dayOfYear, form.ProgressBar1.Value)
+    End Sub
+
     <Fact>
     Public Sub ChangingYearAndMonthRedrawsTheGrid()
         Dim form = Browse(2024, 3)
@@ -23,10 +33,7 @@ Public Class CalendarTests
         Assert.Equal(Color.Tomato, Cell(form, 7).BackColor)
         Assert.Equal(form.BackColor, Cell(form, 8).BackColor)
         Assert.Equal(Color.Yellow, Cell(form, 19).BackColor)
-        Assert.Equal("Петък, 15 Март, 2024", form.Text)
-        Assert.Equal("15.3.2024", form.ToolStripStatusLabel1.Text)
-        Assert.Equal("Ден от годината :75", form.Den_Ot_Godina.Text)
-        Assert.Equal(75, form.ProgressBar1.Value)
+        ShowsTheDay(form, "Петък, 15 Март, 2024", "15.3.2024", 75)
     End Sub
 
     <Fact>
@@ -35,10 +42,7 @@ Public Class CalendarTests
         ClickOn(Cell(form, 35))
         Assert.Equal(Color.Yellow, Cell(form, 35).BackColor)
         Assert.Equal(form.BackColor, Cell(form, 19).BackColor)
-        Assert.Equal("Неделя, 31 Март, 2024", form.Text)
-        Assert.Equal("31.3.2024", form.ToolStripStatusLabel1.Text)
-        Assert.Equal("Ден от годината :91", form.Den_Ot_Godina.Text)
-        Assert.Equal(91, form.ProgressBar1.Value)
+        ShowsTheDay(form, "Неделя, 31 Март, 2024", "31.3.2024", 91)
     End Sub
 
     ' A leap February against a common one, a year of the 1900 century code, and a month that
