@@ -207,7 +207,6 @@ Module Module1
 
         Iz4islqvaneDen()
         Kalend()
-        PokazvaneData()
 
     End Function
     ''' <summary>
@@ -362,8 +361,8 @@ Module Module1
             Case 10 : SMounth = 11
             Case 11 : SMounth = 12 : Korekcia()
         End Select
-        ' Korekcia and Korekcia2 write day 31 or a leap 29 after Navigacia coloured the cells, so
-        ' the colouring runs again for those days.
+        ' The cells are coloured once the grid is whole: Korekcia and Korekcia2 write day 31 or a
+        ' leap 29 after Kalend.
         PokazvaneData()
         DenOtSedmicata()
         SkrivaneNula()
