@@ -12,8 +12,8 @@ Public Class Form1
     End Sub
 
     Private Sub Godin_ValueChanged(sender As Object, e As EventArgs) Handles Godin.ValueChanged, Mes.SelectedIndexChanged
-        ' ToDay makes SMounth current before IzborGodina draws the month with it. The designer's
-        ' Minimum already moves Godin inside InitializeComponent, before the default Form1 exists.
+        ' ToDay lays out the month in Godin and Mes; IzborGodina draws it with the title. The
+        ' designer's Minimum already moves Godin inside InitializeComponent, before the default Form1 exists.
         If IsHandleCreated Then ToDay() : IzborGodina()
     End Sub
 

@@ -225,6 +225,8 @@ Module Module1
     Public Function ToDay() As Integer
         ' Here DvaDniG is year - 2000, which equals the two-digit year only for 2000–2099.
         SYear = (Form1.Godin.Value) : DvaDniG = Form1.Godin.Value - 2000
+        ' Navigacia reads SMounth, so it takes the month in Mes before the grid is built.
+        SMounth = Form1.Mes.SelectedIndex + 1
         Nulirane()
         Navigacia()
         Select Case Form1.Mes.SelectedIndex
@@ -341,7 +343,8 @@ Module Module1
 
         ' The order matters. Cells are reset before Kalend looks for "1". The month corrections
         ' run after Kalend because they overwrite its tail. SkrivaneNula runs after them so the
-        ' zeros they write get hidden.
+        ' zeros they write get hidden. Navigacia reads SMounth, so it takes the month in Mes first.
+        SMounth = Form1.Mes.SelectedIndex + 1
         Nulirane()
         Navigacia()
         ' Mes index 0–11 is January–December. 31-day months get Korekcia to add day 31, and
