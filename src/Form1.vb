@@ -2,9 +2,11 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' DateString is MM-dd-yyyy: characters 0-1 hold the month, 3-4 the day and 6-9 the year.
-        Mounth = DateString.Chars(0) : Mounth2 = DateString.Chars(1)
-        Day = DateString.Chars(3) : Day2 = DateString.Chars(4)
-        Year = DateString.Chars(6) : Year2 = DateString.Chars(7) : Year3 = DateString.Chars(8) : Year4 = DateString.Chars(9)
+        ' It is read once, so every digit comes from the same day.
+        Dim Data As String = DateString
+        Mounth = Data.Chars(0) : Mounth2 = Data.Chars(1)
+        Day = Data.Chars(3) : Day2 = Data.Chars(4)
+        Year = Data.Chars(6) : Year2 = Data.Chars(7) : Year3 = Data.Chars(8) : Year4 = Data.Chars(9)
         LoadCity()
         getzapiski()
         Mes.SelectedIndex = (Mounth & Mounth2) - 1

@@ -50,11 +50,13 @@ Module Module3
     End Function
 
     Public Function getvreme() As Integer
-        ' TimeString is HH:mm:ss, so characters 0-1 hold the hour and 3-4 the minute.
-        Shour = Val(TimeString.Chars(0))
-        Shour = Shour & Val(TimeString.Chars(1))
-        Smin = Val(TimeString.Chars(3))
-        Smin = Smin & Val(TimeString.Chars(4))
+        ' TimeString is HH:mm:ss, so characters 0-1 hold the hour and 3-4 the minute. It is read
+        ' once, so the hour and the minute come from the same moment.
+        Dim Vreme As String = TimeString
+        Shour = Val(Vreme.Chars(0))
+        Shour = Shour & Val(Vreme.Chars(1))
+        Smin = Val(Vreme.Chars(3))
+        Smin = Smin & Val(Vreme.Chars(4))
         ' Must match the names zapiski writes, or openzapiski will not find the note.
         setzapisi = "notice" & "-" & SMounth & "-" & SDay & "-" & Shour & "-" & Smin & ".dat"
         Form1.TextBox3.Text = setzapisi

@@ -561,6 +561,8 @@ Module Module4
     ''' hour - 2 + utc1.
     ''' </summary>
     Public Function zoneshow() As Integer
+        ' The clock is read once, so the hour, minutes and seconds come from the same moment.
+        Dim Vreme As String = TimeString
 
         ' Both branches read the clock the same way. Whether the zone is behind the local clock's
         ' +2 only decides which midnight crossing is tested: forward for offsets of 2 or more,
@@ -568,14 +570,14 @@ Module Module4
         If utc1 >= 2 Then
             ' TimeString gives the local time as "HH:mm:ss" in 24-hour form. Characters 0-1 are
             ' the hour, 3-4 the minutes and 6-7 the seconds; the colons at 2 and 5 are skipped.
-            Shour1 = Val(TimeString.Chars(0))
+            Shour1 = Val(Vreme.Chars(0))
             ' Joins the second hour digit onto the first. For "14:05:09" this rebuilds the hour
             ' from '1' and '4', and the minute and second pairs below are built the same way.
-            Shour1 = Shour1 & Val(TimeString.Chars(1))
-            Smin1 = Val(TimeString.Chars(3))
-            Smin1 = Smin1 & Val(TimeString.Chars(4))
-            Second1 = Val(TimeString.Chars(6))
-            Second1 = Second1 & Val(TimeString.Chars(7))
+            Shour1 = Shour1 & Val(Vreme.Chars(1))
+            Smin1 = Val(Vreme.Chars(3))
+            Smin1 = Smin1 & Val(Vreme.Chars(4))
+            Second1 = Val(Vreme.Chars(6))
+            Second1 = Second1 & Val(Vreme.Chars(7))
             ' Worked example: local 23:xx with utc1 = 5 gives 23 + 5 - 2 = 26, which the next test
             ' wraps.
             RazlikaGM = Shour1 + utc1 - 2
@@ -590,12 +592,12 @@ Module Module4
             End If
         Else
             ' Same parsing as the first branch; see above for the character positions.
-            Shour1 = Val(TimeString.Chars(0))
-            Shour1 = Shour1 & Val(TimeString.Chars(1))
-            Smin1 = Val(TimeString.Chars(3))
-            Smin1 = Smin1 & Val(TimeString.Chars(4))
-            Second1 = Val(TimeString.Chars(6))
-            Second1 = Second1 & Val(TimeString.Chars(7))
+            Shour1 = Val(Vreme.Chars(0))
+            Shour1 = Shour1 & Val(Vreme.Chars(1))
+            Smin1 = Val(Vreme.Chars(3))
+            Smin1 = Smin1 & Val(Vreme.Chars(4))
+            Second1 = Val(Vreme.Chars(6))
+            Second1 = Second1 & Val(Vreme.Chars(7))
             ' Worked example: local 01:xx with utc1 = -5 gives 1 - 2 - 5 = -6, which the next test
             ' wraps.
             RazlikaGM = Shour1 - 2 + utc1
@@ -617,15 +619,17 @@ Module Module4
     ''' both functions.
     ''' </summary>
     Public Function zoneshow2() As Integer
+        ' Read once, as in zoneshow.
+        Dim Vreme As String = TimeString
 
         If utc2 >= 2 Then
-            Shour2 = Val(TimeString.Chars(0))
-            Shour2 = Shour2 & Val(TimeString.Chars(1))
-            Smin2 = Val(TimeString.Chars(3))
-            Smin2 = Smin2 & Val(TimeString.Chars(4))
+            Shour2 = Val(Vreme.Chars(0))
+            Shour2 = Shour2 & Val(Vreme.Chars(1))
+            Smin2 = Val(Vreme.Chars(3))
+            Smin2 = Smin2 & Val(Vreme.Chars(4))
             ' Joins the two second digits in one statement. This gives the same digit pair as the
             ' two-step form used in zoneshow.
-            Second2 = Val(TimeString.Chars(6)) & Val(TimeString.Chars(7))
+            Second2 = Val(Vreme.Chars(6)) & Val(Vreme.Chars(7))
             ' Same rule as zoneshow: local hour minus the assumed +2 of the local clock, plus the
             ' chosen offset. Local 22 with utc2 = 4 gives 24, which wraps to 0 "Утре" (tomorrow).
             RazlikaGM2 = Shour2 + utc2 - 2
@@ -637,11 +641,11 @@ Module Module4
             End If
         Else
             ' Same character positions as above: hour 0-1, minutes 3-4, seconds 6-7.
-            Shour2 = Val(TimeString.Chars(0))
-            Shour2 = Shour2 & Val(TimeString.Chars(1))
-            Smin2 = Val(TimeString.Chars(3))
-            Smin2 = Smin2 & Val(TimeString.Chars(4))
-            Second2 = Val(TimeString.Chars(6)) & Val(TimeString.Chars(7))
+            Shour2 = Val(Vreme.Chars(0))
+            Shour2 = Shour2 & Val(Vreme.Chars(1))
+            Smin2 = Val(Vreme.Chars(3))
+            Smin2 = Smin2 & Val(Vreme.Chars(4))
+            Second2 = Val(Vreme.Chars(6)) & Val(Vreme.Chars(7))
 
             ' Local 00 with utc2 = -3 gives 0 - 2 - 3 = -5, which the next test turns into 19
             ' "Вчера" (yesterday).
