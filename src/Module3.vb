@@ -13,6 +13,8 @@ Module Module3
         file = New StreamWriter("C:/Kalendar_zapiski/" & "notice" & "-" & Form1.SetMonth.Text & "-" & Form1.SetDay.Text & "-" & Form1.SetHour.Text & "-" & Form1.SetMin.Text & ".dat")
         file.WriteLine(Form1.TextBox1.Text)
         file.Close()
+        ' On Error Resume Next goes on past a folder or file that cannot be written; say so.
+        If Err.Number <> 0 Then MsgBox("Записката не е запазена.", MsgBoxStyle.Critical, "Календар - записки")
 
         getzapiski()
 
