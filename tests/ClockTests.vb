@@ -21,20 +21,29 @@ Public Class ClockTests
         Assert.Contains(form.TimeZone2.Text, {Readout(now, -5), Readout(now.AddSeconds(-1), -5)})
     End Sub
 
-    ' Offsets taken from the local hour, so that each way out of zoneshow and zoneshow2 comes
-    ' out whatever the time: 24 wraps forward to 0 tomorrow, -1 back to 23 yesterday, 0 stays.
+    ' TZ is set to a zone where it is now between 00:00 and 01:00, so each way out of zoneshow
+    ' and zoneshow2 comes out whatever the time: +2 and more stay today or wrap forward to
+    ' tomorrow, London (0) and Paris (+1) wrap back to yesterday.
     <Fact>
     Public Sub ReadoutsCrossMidnightBothWays()
         Dim form = OpenForm1()
-        Dim hour = Date.Now.Hour
-        For Each zone In {(26 - hour, "0:\d\d:\d\d Утре"), (1 - hour, "23:\d\d:\d\d Вчера"), (2 - hour, "0:\d\d:\d\d Днес")}
-            utc1 = zone.Item1
-            utc2 = zone.Item1
-            zoneshow()
-            zoneshow2()
-            Assert.Matches("^" & zone.Item2 & "$", form.TimeZone1.Text)
-            Assert.Matches("^" & zone.Item2 & "$", form.TimeZone2.Text)
-        Next
+        Dim hour = Date.UtcNow.Hour
+        Dim zoneBefore = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", If(hour <= 12, "Etc/GMT+" & hour, "Etc/GMT-" & 24 - hour))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            For Each zone In {(26, "0:\d\d:\d\d Утре"), (2, "0:\d\d:\d\d Днес"), (1, "23:\d\d:\d\d Вчера"), (0, "22:\d\d:\d\d Вчера")}
+                utc1 = zone.Item1
+                utc2 = zone.Item1
+                zoneshow()
+                zoneshow2()
+                Assert.Matches("^" & zone.Item2 & "$", form.TimeZone1.Text)
+                Assert.Matches("^" & zone.Item2 & "$", form.TimeZone2.Text)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("TZ", zoneBefore)
+            TimeZoneInfo.ClearCachedData()
+        End Try
     End Sub
 
     <Fact>
