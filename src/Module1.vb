@@ -204,6 +204,8 @@ Module Module1
         ' Day and Day2 are strings, so + joins them rather than adding: Day "1" and Day2 "5" give
         ' SDay 15, not 6.
         SDay = Day + Day2
+        ' Iz4islqvaneDen picks the month code by SMounth, so it takes the month in Mes first.
+        SMounth = Form1.Mes.SelectedIndex + 1
 
         Iz4islqvaneDen()
         Kalend()
@@ -225,8 +227,6 @@ Module Module1
     Public Function ToDay() As Integer
         ' Here DvaDniG is year - 2000, which equals the two-digit year only for 2000–2099.
         SYear = (Form1.Godin.Value) : DvaDniG = Form1.Godin.Value - 2000
-        ' Navigacia reads SMounth, so it takes the month in Mes before the grid is built.
-        SMounth = Form1.Mes.SelectedIndex + 1
         Nulirane()
         Navigacia()
         Select Case Form1.Mes.SelectedIndex
@@ -343,8 +343,7 @@ Module Module1
 
         ' The order matters. Cells are reset before Kalend looks for "1". The month corrections
         ' run after Kalend because they overwrite its tail. SkrivaneNula runs after them so the
-        ' zeros they write get hidden. Navigacia reads SMounth, so it takes the month in Mes first.
-        SMounth = Form1.Mes.SelectedIndex + 1
+        ' zeros they write get hidden.
         Nulirane()
         Navigacia()
         ' Mes index 0–11 is January–December. 31-day months get Korekcia to add day 31, and
